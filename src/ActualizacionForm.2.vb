@@ -21,7 +21,7 @@ Partial Public Class ActualizacionForm
         ' Propósito : Carga el formulario mientras aparece el splash.
         '----------------------------------------------------------------------------------------
         <System.STAThreadAttribute(), System.LoaderOptimization(LoaderOptimization.SingleDomain)> _
-        Private Sub ActualizacionForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub ActualizacionForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
             Try
                 ' Priority is raised only while loading. Shown sets it back to Normal.
                 Process.GetCurrentProcess().PriorityClass = ProcessPriorityClass.High
@@ -90,7 +90,7 @@ Partial Public Class ActualizacionForm
         ' Fecha     : 09/04/2009 09:13
         ' Propósito : Muestra el formulario.
         '----------------------------------------------------------------------------------------
-        Private Sub ActualizacionForm_Shown(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub ActualizacionForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
             If Not bOnix Then
                 If bActualizandoActualizador Then
                     ActualizaActualizador()

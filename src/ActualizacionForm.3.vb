@@ -11,7 +11,7 @@ Imports Microsoft.VisualBasic.FileIO
 ''' Formulario con los módulos actualizables y actualización de los mismos.
 ''' </summary>
 Partial Public Class ActualizacionForm
-    Inherits Recursos.Comun.ControlUX.IntecoForm
+    Inherits Recursos.Comun.ControlUX.GalvaraForm
 
 #Region "Declaraciones"
 

@@ -443,6 +443,12 @@ Partial Public Class ActualizacionForm
     Private Sub InicializaVariablesGenerales()
 
         GLOBAL_Ruta = My.Application.Info.DirectoryPath
+        mySplashForm = New SplashForm
+        myThreadMuestraSplash = New Threads.ThreadBasico(AddressOf MuestraSplash)
+        myThreadInicializaFormulario = New Threads.ThreadBasico(AddressOf InicializaFormulario)
+        myToolTip = New ToolTip
+        myDataSetConfigActualizacion = New DataSet
+        mySizFormIni = SizeFromClientSize(uxPanelComponentes.Size)
     End Sub
 
     Private Sub InicializaConexion()

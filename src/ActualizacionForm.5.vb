@@ -10,7 +10,6 @@ Imports System.IO
 Imports RecursosAc
 Imports System.Web.Services.Protocols
 Imports System.Threading.Thread
-Imports System.Net.WebRequestMethods
 
 Partial Public Class ActualizacionForm
     Inherits ControlUX.GalvaraForm
@@ -225,6 +224,27 @@ Partial Public Class ActualizacionForm
         uxButtonCancelar.Image = GLOBAL_ResourceManager.GetObject("Stop16")
     End Sub
 
+
+    ' Muestra el panel de la vista pedida, en el hueco de la ventana, y oculta los demás.
+    Private Sub CambiaVista(ByVal iVista As Vista)
+        Dim panelVista As Panel() = {uxPanelComponentes, uxPanelProgreso, uxPanelOpciones, uxPanelSimplificado}
+        If iVista = Vista.Progreso Then InicializaPanelProgreso()
+        For Each panel As Panel In panelVista
+            panel.Location = New Point(0, 0)
+            panel.Visible = panel Is panelVista(iVista)
+        Next
+        panelVista(iVista).BringToFront()
+        iVistaActual = iVista
+    End Sub
+
+    ' Cierra el splash desde su propio hilo en cuanto tiene ventana.
+    Private Sub TerminaSplash()
+        Dim dtLimite As Date = Date.Now.AddSeconds(10)
+        While Not mySplashForm.IsHandleCreated AndAlso Date.Now < dtLimite
+            Threading.Thread.Sleep(20)
+        End While
+        If mySplashForm.IsHandleCreated Then mySplashForm.Invoke(New CierraSplash(AddressOf mySplashForm.Cierra))
+    End Sub
 
     'Muestra un aviso de que hay que esperar porque los componentes están abiertos
     Private Sub CompruebaProcesoRemoto()
