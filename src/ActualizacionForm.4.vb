@@ -449,6 +449,13 @@ Partial Public Class ActualizacionForm
         myToolTip = New ToolTip
         myDataSetConfigActualizacion = New DataSet
         mySizFormIni = SizeFromClientSize(uxPanelComponentes.Size)
+        sServidorParametro = String.Empty
+        sBaseDatosParametro = String.Empty
+        sProcesoLlamadorParametro = String.Empty
+        sRutaProgramaLlamadorParametro = String.Empty
+        sNombreProgramaParametro = String.Empty
+        sRutaDescarga = String.Empty
+        sCarpetaLocalPredeterminada = String.Empty
     End Sub
 
     Private Sub InicializaConexion()
