@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Pone en marcha los sustitutos de los servidores con los que habla el actualizador y, salvo
-# con --servicios, arranca el actualizador con los argumentos dados (o los del ejemplo).
+# Pone en marcha los sustitutos de los servidores con los que habla el actualizador y arranca
+# el actualizador con los argumentos dados (o los del ejemplo). Con --pruebas solo prepara los
+# datos, el FTP y el HTTP: las pruebas arrancan el servicio de distribución que necesitan.
 #  - los nombres distribucion.example y apps2.example apuntan a esta máquina (/etc/hosts);
 #  - datos de prueba en /srv/actualizacion (stubs/datos/crea.sh);
 #  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp;
@@ -34,10 +35,10 @@ vsftpd /etc/vsftpd-actualizacion.conf
 pkill -f "http.server 8081" || true
 nohup python3 -m http.server 8081 --bind 127.0.0.1 --directory $BASE/ftp >/dev/null 2>&1 &
 pkill -f DistribucionSrv.exe || true
+[[ ${1:-} == --pruebas ]] && exit 0
 nohup mono "$RAIZ/stubs/DistribucionSrv/bin/Debug/net48/DistribucionSrv.exe" "$RAIZ/stubs/DistribucionSrv/Datos.xml" \
   http://distribucion.example:8080/ http://apps2.example:21400/ >/tmp/DistribucionSrv.log 2>&1 &
 sleep 1
-[[ ${1:-} == --servicios ]] && exit 0
 cd "$RAIZ/src/bin/Debug/net48"
 ARGS=("$@"); [[ ${#ARGS[@]} -gt 0 ]] || ARGS=(/p3 /r$BASE/llamador /ePrueba /nPrueba /d/tmp/descargas)
 MONO_IOMAP=all exec mono Actualizacion.exe "${ARGS[@]}"

@@ -87,7 +87,7 @@ Module Servicio
     ' Los textos de los cambios de las versiones posteriores a la indicada, de la más antigua a la más nueva.
     Private Function CogeCambiosVersion(ByVal iIdModulo As Integer, ByVal iPrincipal As Integer, ByVal iSecundaria As Integer) As String
         Dim cambios As DataTable = Filtra("RegistroCambios", "IdModulo = " & iIdModulo & " AND (VersionPrincipal > " & iPrincipal & " OR (VersionPrincipal = " & iPrincipal & " AND VersionSecundaria > " & iSecundaria & "))")
-        Return String.Join(vbCrLf, cambios.Rows.Cast(Of DataRow).OrderBy(Function(f) CInt(f("VersionPrincipal"))).ThenBy(Function(f) CInt(f("VersionSecundaria"))).Select(Function(f) CStr(f("Texto"))))
+        Return String.Join(vbLf, cambios.Rows.Cast(Of DataRow).OrderBy(Function(f) CInt(f("VersionPrincipal"))).ThenBy(Function(f) CInt(f("VersionSecundaria"))).Select(Function(f) CStr(f("Texto"))))
     End Function
 
     Private Function ComoXml(ByVal tabla As DataTable, ByVal sNombre As String) As String
