@@ -4,8 +4,8 @@
 # datos, el FTP y el HTTP: las pruebas arrancan el servicio de distribución que necesitan.
 #  - los nombres distribucion.example y apps2.example apuntan a esta máquina (/etc/hosts);
 #  - datos de prueba en /srv/actualizacion (stubs/datos/crea.sh);
-#  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp;
-#  - un servidor HTTP en 127.0.0.1:8081 con los mismos paquetes (ruta de la aplicación 4);
+#  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp, a 1 MB/s;
+#  - un servidor HTTP en 127.0.0.1:8081 con los paquetes de /srv/actualizacion/web (aplicación 4);
 #  - el servicio de distribución (stubs/DistribucionSrv) en las dos direcciones del programa.
 set -euo pipefail
 RAIZ=$(cd "$(dirname "$0")/.." && pwd)
@@ -23,6 +23,7 @@ listen_address=127.0.0.1
 anonymous_enable=NO
 local_enable=YES
 local_root=$BASE/ftp
+local_max_rate=1000000
 pasv_min_port=40000
 pasv_max_port=40100
 seccomp_sandbox=NO
@@ -33,7 +34,7 @@ FIN
 pkill -x vsftpd || true
 vsftpd /etc/vsftpd-actualizacion.conf
 pkill -f "http.server 8081" || true
-nohup python3 -m http.server 8081 --bind 127.0.0.1 --directory $BASE/ftp >/dev/null 2>&1 &
+nohup python3 -m http.server 8081 --bind 127.0.0.1 --directory $BASE/web >/dev/null 2>&1 &
 pkill -f DistribucionSrv.exe || true
 [[ ${1:-} == --pruebas ]] && exit 0
 nohup mono "$RAIZ/stubs/DistribucionSrv/bin/Debug/net48/DistribucionSrv.exe" "$RAIZ/stubs/DistribucionSrv/Datos.xml" \

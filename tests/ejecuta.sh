@@ -8,7 +8,7 @@ CONSOLA=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.c
 SALIDA=$(mktemp)
 set +e
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$CONSOLA" \
-  "$RAIZ/tests/Actualizacion.Tests/bin/Debug/net48/Actualizacion.Tests.dll" -noshadow "$@" 2>&1 | tee "$SALIDA"
+  "$RAIZ/tests/Actualizacion.Tests/bin/Debug/net48/Actualizacion.Tests.exe" -noshadow "$@" 2>&1 | tee "$SALIDA"
 RC=${PIPESTATUS[0]}
 set -e
 # Resumen: "Total: N, Errors: E, Failed: F, Skipped: S"

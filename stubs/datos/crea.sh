@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Crea los datos de prueba en la carpeta dada: la carpeta de un programa llamador con módulos
 # instalados (llamador/) y los paquetes de los módulos (ftp/ y su copia en red/), tal como los
-# describe stubs/DistribucionSrv/Datos.xml. Utilidades.zip falta a propósito.
+# describe stubs/DistribucionSrv/Datos.xml. Utilidades.zip falta en ftp/ a propósito y está en
+# red/; web/ tiene el paquete que solo se sirve por HTTP; Grande.zip tarda en descargarse.
 set -euo pipefail
 DESTINO=$1
 VBC=$(ls -d /usr/share/dotnet/sdk/*/Roslyn/bincore/vbc.dll | tail -1)
@@ -20,7 +21,7 @@ compila() {
 }
 # empaqueta PAQUETE ARCHIVO...: un ZIP con los archivos dados, sin carpetas.
 empaqueta() { local zip=$1; shift; (cd "$TMP/p" && python3 -m zipfile -c "$DESTINO/ftp/$zip" "$@"); }
-rm -rf "$DESTINO/llamador" "$DESTINO/ftp" "$DESTINO/red"; mkdir -p "$DESTINO/ftp" "$DESTINO/red" "$TMP/p"
+rm -rf "$DESTINO/llamador" "$DESTINO/ftp" "$DESTINO/red" "$DESTINO/web" "$DESTINO/copias"; mkdir -p "$DESTINO/ftp" "$DESTINO/red" "$DESTINO/web" "$TMP/p"
 compila Prueba 2.1 "$DESTINO/llamador/Prueba.exe"
 compila Informes 2.0 "$DESTINO/llamador/Modulos/Informes.dll"
 compila Contabilidad 2.5 "$DESTINO/llamador/Modulos/Contabilidad.dll"
@@ -33,4 +34,7 @@ compila Contabilidad 3.0 "$TMP/p/Contabilidad.dll"; empaqueta Contabilidad.zip C
 printf '<Listados>\n  <Version><Principal>1</Principal><Secundaria>2</Secundaria></Version>\n</Listados>\n' > "$TMP/p/Listados.xml"
 empaqueta Listados.zip Listados.xml
 cp "$DESTINO"/ftp/* "$DESTINO/red/"
+cp "$DESTINO/llamador/Modulos/Utilidades.dll" "$TMP/p/"; empaqueta Utilidades.zip Utilidades.dll; mv "$DESTINO/ftp/Utilidades.zip" "$DESTINO/red/"
+cp "$DESTINO/ftp/Informes.zip" "$DESTINO/web/InformesWeb.zip"
+python3 -c "import os; open('$TMP/p/Grande.dll', 'wb').write(os.urandom(3000000))"; empaqueta Grande.zip Grande.dll
 rm -rf "$TMP"

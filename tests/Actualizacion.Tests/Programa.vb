@@ -13,9 +13,20 @@ Friend Class Programa
     ' Datos de prueba que crea stubs/arranca.sh.
     Public Const sDatos As String = "/srv/actualizacion"
     Public ReadOnly Formulario As ActualizacionForm
-    Private ReadOnly myHilo As Thread
+    ' Mono guarda en un campo Shared el control por el que WindowsFormsSynchronizationContext
+    ' envía al hilo de la interfaz: todos los arranques van al mismo hilo STA, uno tras otro.
+    Private Shared ReadOnly myArranques As New Concurrent.BlockingCollection(Of String())
 
     Shared Sub New()
+        Dim main As MethodInfo = GetType(ActualizacionForm).Assembly.GetType("Actualizacion.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Dim hilo As New Thread(Sub()
+                                   For Each args As String() In myArranques.GetConsumingEnumerable()
+                                       main.Invoke(Nothing, New Object() {args})
+                                   Next
+                               End Sub)
+        hilo.SetApartmentState(ApartmentState.STA)
+        hilo.IsBackground = True
+        hilo.Start()
         File.Copy(Carpeta & "ConfigActualizacion.xml", Carpeta & "ConfigActualizacion.original", True)
     End Sub
 
@@ -26,11 +37,7 @@ Friend Class Programa
 
     Public Sub New(ByVal bConfiguracionNueva As Boolean, ParamArray args As String())
         If bConfiguracionNueva Then File.Copy(Carpeta & "ConfigActualizacion.original", Carpeta & "ConfigActualizacion.xml", True)
-        Dim main As MethodInfo = GetType(ActualizacionForm).Assembly.GetType("Actualizacion.My.MyApplication").GetMethod("Main", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public)
-        myHilo = New Thread(Sub() main.Invoke(Nothing, New Object() {args}))
-        myHilo.SetApartmentState(ApartmentState.STA)
-        myHilo.IsBackground = True
-        myHilo.Start()
+        myArranques.Add(args)
         Espera(Function() Ventanas.OfType(Of ActualizacionForm).Any(Function(f) f.Visible))
         Formulario = Ventanas.OfType(Of ActualizacionForm).First()
     End Sub
@@ -74,6 +81,40 @@ Friend Class Programa
         Return EnVentana(Function() CType(Campo("uxDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow).ToList())
     End Function
 
+    ''' <summary>Espera el mensaje que contiene el texto, pulsa su botón y devuelve el mensaje entero.</summary>
+    Public Shared Function Contesta(ByVal sTexto As String, ByVal sBoton As String) As String
+        Dim mensaje As Form = Nothing
+        Dim sMensaje As String = Nothing
+        Espera(Function()
+                   For Each ventana As Form In Ventanas().Where(Function(f) f.GetType().Name = "MessageBoxForm")
+                       sMensaje = CStr(ventana.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ventana))
+                       If sMensaje.Contains(sTexto) Then mensaje = ventana
+                   Next
+                   Return mensaje IsNot Nothing AndAlso mensaje.Controls.OfType(Of Button).Any(Function(b) b.Text = sBoton)
+               End Function)
+        mensaje.Invoke(New Action(Sub() mensaje.Controls.OfType(Of Button).First(Function(b) b.Text = sBoton).PerformClick()))
+        Return sMensaje
+    End Function
+
+    ''' <summary>
+    ''' Ejecuta en otro proceso un escenario (Sub Shared de las pruebas, que recibe los argumentos),
+    ''' para los caminos que terminan el programa con End. Devuelve el código de salida.
+    ''' </summary>
+    Public Shared Function EnOtroProceso(ByVal sEscenario As String, ParamArray args As String()) As Integer
+        Dim inicio As New ProcessStartInfo("mono", """" & Carpeta & "Actualizacion.Tests.exe"" " & sEscenario & " " & String.Join(" ", args.Select(Function(a) """" & a & """")))
+        inicio.UseShellExecute = False
+        Using proceso As Process = Process.Start(inicio)
+            If Not proceso.WaitForExit(180000) Then proceso.Kill()
+            Return proceso.ExitCode
+        End Using
+    End Function
+
+    ''' <summary>Punto de entrada del otro proceso: "Clase.Escenario" y sus argumentos.</summary>
+    Public Shared Sub Main(ByVal args As String())
+        Dim partes() As String = args(0).Split("."c)
+        GetType(Programa).Assembly.GetType("Actualizacion.Tests." & partes(0)).GetMethod(partes(1)).Invoke(Nothing, New Object() {args.Skip(1).ToArray()})
+    End Sub
+
     ''' <summary>Copia nueva de la carpeta del programa llamador de los datos de prueba.</summary>
     Public Shared Function CreaLlamador() As String
         Dim sCarpeta As String = Path.Combine(Path.GetTempPath(), "llamador-" & Guid.NewGuid().ToString("N"))
@@ -83,7 +124,7 @@ Friend Class Programa
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Formulario.IsDisposed Then Formulario.Invoke(New Action(AddressOf Formulario.Close))
-        myHilo.Join(10000)
+        Espera(Function() Formulario.IsDisposed AndAlso Not Ventanas.Any())
     End Sub
 
 End Class
