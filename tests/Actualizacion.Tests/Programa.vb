@@ -49,11 +49,20 @@ Friend Class Programa
     ''' <summary>Espera a que se cumpla la condición; falla pasado el plazo.</summary>
     Public Shared Sub Espera(ByVal condicion As Func(Of Boolean), Optional ByVal iSegundos As Integer = 60)
         Dim dtLimite As Date = Date.Now.AddSeconds(iSegundos)
-        While Not condicion()
+        While Not Cumple(condicion)
             If Date.Now > dtLimite Then Throw New TimeoutException("No se cumplió la condición esperada.")
             Thread.Sleep(100)
         End While
     End Sub
+
+    ' Una condición que falla (un archivo a medio escribir, por ejemplo) aún no se cumple.
+    Private Shared Function Cumple(ByVal condicion As Func(Of Boolean)) As Boolean
+        Try
+            Return condicion()
+        Catch
+            Return False
+        End Try
+    End Function
 
     ''' <summary>Ejecuta la función en el hilo de la ventana.</summary>
     Public Function EnVentana(Of T)(ByVal funcion As Func(Of T)) As T
@@ -90,9 +99,15 @@ Friend Class Programa
                        sMensaje = CStr(ventana.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(ventana))
                        If sMensaje.Contains(sTexto) Then mensaje = ventana
                    Next
-                   Return mensaje IsNot Nothing AndAlso mensaje.Controls.OfType(Of Button).Any(Function(b) b.Text = sBoton)
+                   Return mensaje IsNot Nothing AndAlso mensaje.Visible
                End Function)
-        mensaje.Invoke(New Action(Sub() mensaje.Controls.OfType(Of Button).First(Function(b) b.Text = sBoton).PerformClick()))
+        ' Se pulsa hasta que se cierra: una pulsación anterior a ShowDialog se perdería.
+        Espera(Function()
+                   If Not Ventanas().Contains(mensaje) Then Return True
+                   mensaje.BeginInvoke(New Action(Sub() mensaje.Controls.OfType(Of Button).First(Function(b) b.Text = sBoton).PerformClick()))
+                   Thread.Sleep(300)
+                   Return False
+               End Function)
         Return sMensaje
     End Function
 
