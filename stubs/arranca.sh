@@ -4,7 +4,7 @@
 # datos, el FTP y el HTTP: las pruebas arrancan el servicio de distribución que necesitan.
 #  - los nombres distribucion.example y apps2.example apuntan a esta máquina (/etc/hosts);
 #  - datos de prueba en /srv/actualizacion (stubs/datos/crea.sh);
-#  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp, a 1 MB/s;
+#  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp, a 300 kB/s;
 #  - un servidor HTTP en 127.0.0.1:8081 con los paquetes de /srv/actualizacion/web (aplicación 4);
 #  - el servicio de distribución (stubs/DistribucionSrv) en las dos direcciones del programa.
 set -euo pipefail
@@ -23,7 +23,7 @@ listen_address=127.0.0.1
 anonymous_enable=NO
 local_enable=YES
 local_root=$BASE/ftp
-local_max_rate=1000000
+local_max_rate=300000
 pasv_min_port=40000
 pasv_max_port=40100
 seccomp_sandbox=NO

@@ -36,5 +36,7 @@ empaqueta Listados.zip Listados.xml
 cp "$DESTINO"/ftp/* "$DESTINO/red/"
 cp "$DESTINO/llamador/Modulos/Utilidades.dll" "$TMP/p/"; empaqueta Utilidades.zip Utilidades.dll; mv "$DESTINO/ftp/Utilidades.zip" "$DESTINO/red/"
 cp "$DESTINO/ftp/Informes.zip" "$DESTINO/web/InformesWeb.zip"
+# El paquete del propio actualizador: un programa que, al ejecutarse, lo anota (Prueba.vb).
+cp "$DESTINO/llamador/Prueba.exe" "$DESTINO/ftp/Actualizador.exe"
 python3 -c "import os; open('$TMP/p/Grande.dll', 'wb').write(os.urandom(3000000))"; empaqueta Grande.zip Grande.dll
 rm -rf "$TMP"

@@ -27,7 +27,6 @@ Friend Class Programa
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.IsBackground = True
         hilo.Start()
-        File.Copy(Carpeta & "ConfigActualizacion.xml", Carpeta & "ConfigActualizacion.original", True)
     End Sub
 
     ''' <summary>Arranca el programa con la configuración con que se distribuye.</summary>
@@ -40,6 +39,9 @@ Friend Class Programa
         myArranques.Add(args)
         Espera(Function() Ventanas.OfType(Of ActualizacionForm).Any(Function(f) f.Visible))
         Formulario = Ventanas.OfType(Of ActualizacionForm).First()
+        ' Mono muestra la ventana antes de Load: se espera a que Load empiece (crea la
+        ' configuración) y acabe (devuelve el cursor normal).
+        Espera(Function() Campo("myDataSetConfigActualizacion") IsNot Nothing AndAlso Formulario.Cursor Is Cursors.Default)
     End Sub
 
     Public Shared Function Ventanas() As List(Of Form)
@@ -153,11 +155,20 @@ Friend Class Servicio
     Private ReadOnly myProceso As Process
 
     Public Sub New(ParamArray prefijos As String())
-        Dim inicio As New ProcessStartInfo("mono", """" & Programa.Carpeta & "DistribucionSrv.exe"" """ & Programa.Carpeta & "Datos.xml"" " & String.Join(" ", prefijos))
+        Me.New(Programa.Carpeta & "Datos.xml", prefijos)
+    End Sub
+
+    Public Sub New(ByVal sArchivoDatos As String, ByVal prefijos As String())
+        Dim inicio As New ProcessStartInfo("mono", """" & Programa.Carpeta & "DistribucionSrv.exe"" """ & sArchivoDatos & """ " & String.Join(" ", prefijos))
         inicio.UseShellExecute = False
         inicio.RedirectStandardOutput = True
         myProceso = Process.Start(inicio)
         myProceso.StandardOutput.ReadLine()
+    End Sub
+
+    ''' <summary>Detiene (-STOP) o reanuda (-CONT) el servicio.</summary>
+    Public Sub Senal(ByVal sSenal As String)
+        Process.Start("kill", sSenal & " " & myProceso.Id).WaitForExit()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
