@@ -6,6 +6,7 @@
 #  - datos de prueba en /srv/actualizacion (stubs/datos/crea.sh);
 #  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp, a 300 kB/s;
 #  - un servidor HTTP en 127.0.0.1:8081 con los paquetes de /srv/actualizacion/web (aplicación 4);
+#  - MariaDB con la base de datos del modo /s /b (stubs/mariadb/actualizacion.sql);
 #  - el servicio de distribución (stubs/DistribucionSrv) en las dos direcciones del programa.
 set -euo pipefail
 RAIZ=$(cd "$(dirname "$0")/.." && pwd)
@@ -33,6 +34,9 @@ background=YES
 FIN
 pkill -x vsftpd || true
 vsftpd /etc/vsftpd-actualizacion.conf
+service mariadb start >/dev/null 2>&1 || (nohup mysqld_safe >/dev/null 2>&1 &)
+for i in $(seq 1 30); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
+mysql < "$RAIZ/stubs/mariadb/actualizacion.sql"
 pkill -f "http.server 8081" || true
 nohup python3 -m http.server 8081 --bind 127.0.0.1 --directory $BASE/web >/dev/null 2>&1 &
 pkill -f DistribucionSrv.exe || true

@@ -14,7 +14,7 @@ Public Class PruebaActualizacion
         Return programa
     End Function
 
-    Private Shared Function Termina(ByVal programa As Programa) As String
+    Friend Shared Function Termina(ByVal programa As Programa) As String
         Programa.Espera(Function() programa.EnVentana(Function() CType(programa.Campo("uxLabelFinalizado"), Label).Visible))
         Return programa.Texto("uxLabelFinalizado")
     End Function

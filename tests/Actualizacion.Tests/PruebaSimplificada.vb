@@ -4,7 +4,7 @@ Imports Actualizacion
 Public Class PruebaSimplificada
 
     ''' <summary>Un proceso del usuario con el nombre del programa llamador (Prueba), como si estuviera abierto.</summary>
-    Private Shared Function AbreLlamador() As Process
+    Friend Shared Function AbreLlamador() As Process
         Dim sPrueba As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "Prueba")
         Directory.CreateDirectory(Path.GetDirectoryName(sPrueba))
         File.Copy("/bin/sleep", sPrueba)
