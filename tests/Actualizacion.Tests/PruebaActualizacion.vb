@@ -3,7 +3,7 @@ Imports Actualizacion
 ''' <summary>Actualización de los módulos desde la vista completa.</summary>
 Public Class PruebaActualizacion
 
-    Private Shared Function Version(ByVal sArchivo As String) As String
+    Friend Shared Function Version(ByVal sArchivo As String) As String
         Dim info As FileVersionInfo = FileVersionInfo.GetVersionInfo(sArchivo)
         Return info.FileMajorPart & "." & info.FileMinorPart
     End Function

@@ -20,11 +20,6 @@ Public Class PruebaSimplificada
         Return programa.EnVentana(Function() CType(programa.Campo(sBoton), Button).Enabled)
     End Function
 
-    Private Shared Function Version(ByVal sArchivo As String) As String
-        Dim info As FileVersionInfo = FileVersionInfo.GetVersionInfo(sArchivo)
-        Return info.FileMajorPart & "." & info.FileMinorPart
-    End Function
-
     <Fact>
     Public Sub EsperaALaConfiguracionYOpcionesMuestraLaLista()
         Using servicio As New Servicio(Servicio.sDireccion1)
@@ -59,8 +54,8 @@ Public Class PruebaSimplificada
             Programa.Espera(Function() programa.Texto("uxLabelFinalizadoSimplificado") = "La actualización ha terminado." AndAlso Habilitado(programa, "uxbtnSalir"))
             Assert.True(llamador.WaitForExit(5000))
             Assert.Equal("100 %", programa.Texto("uxLabelPorcentajeSimplificado"))
-            Assert.Equal("3.0", Version(sLlamador & "/Modulos/Contabilidad.dll"))
-            Assert.Equal("2.3", Version(sLlamador & "/Modulos/Informes.dll"))
+            Assert.Equal("3.0", PruebaActualizacion.Version(sLlamador & "/Modulos/Contabilidad.dll"))
+            Assert.Equal("2.3", PruebaActualizacion.Version(sLlamador & "/Modulos/Informes.dll"))
             Assert.True(CBool(programa.Campo("bEjecutarAlSalir")))
         End Using
     End Sub
@@ -93,7 +88,7 @@ Public Class PruebaSimplificada
         Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador, "/m")
             Programa.Espera(Function() programa.EnVentana(Function() CType(programa.Campo("uxLabelFinalizado"), Label).Visible))
             Assert.Equal("La actualización ha terminado.", programa.Texto("uxLabelFinalizado"))
-            Assert.Equal("3.0", Version(sLlamador & "/Modulos/Contabilidad.dll"))
+            Assert.Equal("3.0", PruebaActualizacion.Version(sLlamador & "/Modulos/Contabilidad.dll"))
         End Using
     End Sub
 
