@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Pone en marcha los sustitutos de los servidores con los que habla el actualizador y arranca
 # el actualizador con los argumentos dados (o los del ejemplo). Con --pruebas solo prepara los
-# datos, el FTP y el HTTP: las pruebas arrancan el servicio de distribución que necesitan.
+# datos, el FTP, el HTTP y MariaDB: las pruebas arrancan el servicio de distribución que necesitan.
 #  - los nombres distribucion.example y apps2.example apuntan a esta máquina (/etc/hosts);
 #  - datos de prueba en /srv/actualizacion (stubs/datos/crea.sh);
 #  - vsftpd en 127.0.0.1:21, usuario distribucion, con los paquetes de /srv/actualizacion/ftp, a 300 kB/s;
