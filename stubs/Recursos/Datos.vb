@@ -57,7 +57,6 @@ Namespace Recursos.Comun.Datos
                 Dim comando As MySqlCommand = CreaComando(conexion, sProcedimiento)
                 comando.Parameters.AddRange(parametros.Lista.ToArray())
                 comando.ExecuteNonQuery()
-                comando.Parameters.Clear()
             End Using
         End Sub
 
