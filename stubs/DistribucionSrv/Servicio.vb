@@ -48,7 +48,6 @@ Module Servicio
         contexto.Response.Close()
     End Sub
 
-
     Private Function Sobre(ByVal sCuerpo As String) As String
         Return "<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body>" & sCuerpo & "</soap:Body></soap:Envelope>"
     End Function
