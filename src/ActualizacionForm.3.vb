@@ -22,7 +22,7 @@ Partial Public Class ActualizacionForm
     ''' </summary>
     ''' <returns>Falso si no se puede cerrar alguno de los procesos necesarios para continuar la actualización, cierto en caso contrario.</returns>
     Public Function CerrarProcesos() As Boolean
-        Dim Procesos As Process() = System.Diagnostics.Process.GetProcesses(System.Environment.MachineName)
+        Dim Procesos As Process() = System.Diagnostics.Process.GetProcessesByName(sProcesoLlamadorParametro, System.Environment.MachineName)
         Dim bPuedeCerrar As Boolean = True
         Dim bCerrados As Boolean = False
         For Each myProceso As Process In Procesos

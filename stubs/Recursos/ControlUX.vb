@@ -22,6 +22,7 @@ Namespace Recursos.Comun.ControlUX
         ''' <summary>Enlaza la tabla con la rejilla, usando las columnas definidas en ella.</summary>
         Public Sub CargaGrid(ByVal tabla As DataTable, ByVal rejilla As DataGridView)
             rejilla.AutoGenerateColumns = False
+            rejilla.ClearSelection()
             rejilla.DataSource = tabla
         End Sub
 

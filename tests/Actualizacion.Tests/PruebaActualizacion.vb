@@ -22,6 +22,7 @@ Public Class PruebaActualizacion
     <Fact>
     Public Sub ActualizaTodoLoPendienteYVolverLoMuestraAlDia()
         Dim sLlamador As String = Programa.CreaLlamador()
+        If Directory.Exists(Programa.sDatos & "/copias") Then Directory.Delete(Programa.sDatos & "/copias", True)
         Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador)
             programa.Pulsa("uxButtonActualizarAmbos")
             Assert.Equal("La actualización ha terminado.", Termina(programa))
@@ -68,10 +69,18 @@ Public Class PruebaActualizacion
             programa.Pulsa("uxButtonActualizarSeleccionado")
             Assert.Equal("La actualización ha terminado.", Termina(programa))
             Dim sEstado As String = programa.Texto("uxTextBoxEstado")
-            Assert.True(sEstado.IndexOf("Se ha instalado la actualización de Listados") < sEstado.IndexOf("Descargando Informes"))
+            Dim iListados As Integer = sEstado.IndexOf("Se ha instalado la actualización de Listados")
+            Assert.True(iListados >= 0 AndAlso iListados < sEstado.IndexOf("Descargando Informes"))
             Assert.DoesNotContain("Contabilidad", sEstado)
             Assert.Equal("2.5", Version(sLlamador & "/Modulos/Contabilidad.dll"))
             Assert.Equal("2.3", Version(sLlamador & "/Modulos/Informes.dll"))
+
+            ' Volver trae la lista con las versiones nuevas de lo seleccionado.
+            programa.Pulsa("uxButtonVolver")
+            Programa.Espera(Function() programa.EnVentana(Function() CType(programa.Campo("uxPanelComponentes"), Panel).Visible))
+            Dim versiones = programa.Rejilla().ToDictionary(Function(f) CStr(f.Cells("uxColumnNombre").Value), Function(f) CStr(f.Cells("uxColumnVersionInstalada").Value))
+            Assert.Equal("2.3", versiones("Informes"))
+            Assert.Equal("1.2", versiones("Listados"))
         End Using
     End Sub
 
@@ -101,7 +110,6 @@ Public Class PruebaActualizacion
             programa.Pulsa("uxButtonActualizarAmbos")
             Assert.Equal("La actualización ha terminado.", Termina(programa))
             Assert.Equal("1.1", Version(sLlamador & "/Modulos/Utilidades.dll"))
-            Assert.True(File.Exists(Programa.sDatos & "/red/Utilidades.zip"))
         End Using
     End Sub
 

@@ -45,7 +45,11 @@ Public Class PruebaSimplificada
         Dim llamador As Process = AbreLlamador()
         Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador, "/o")
             Programa.Espera(Function() Habilitado(programa, "uxbtnActualizar"))
+            ' Otro proceso que acaba mientras se pregunta no detiene la actualización.
+            Dim corto As Process = Process.Start("sleep", "2")
             programa.Pulsa("uxbtnActualizar")
+            Programa.Espera(Function() Programa.Ventanas().Any(Function(f) f.GetType().Name = "MessageBoxForm"))
+            corto.WaitForExit()
             Programa.Contesta("El programa está abierto. Es necesario cerrarlo para continuar.", "Yes")
             ' Programa de prueba (principal), Informes, Contabilidad y Listados: cada uno acaba preguntando.
             For i As Integer = 1 To 4
