@@ -62,8 +62,7 @@ Public Class PruebaOpciones
 
             programa.Pulsa("uxButtonVolverOpciones")
             programa.Pulsa("uxButtonActualizarAmbos")
-            Programa.Espera(Function() programa.EnVentana(Function() CType(programa.Campo("uxLabelFinalizado"), Label).Visible))
-            Assert.Equal("La actualización ha terminado.", programa.Texto("uxLabelFinalizado"))
+            Assert.Equal("La actualización ha terminado.", PruebaActualizacion.Termina(programa))
             Assert.True(File.Exists(sLlamador & "/Modulos/Utilidades.dll"))
         End Using
     End Sub

@@ -90,8 +90,7 @@ Public Class PruebaSimplificada
     Public Sub ForzadaEnLaVistaCompletaEmpiezaSola()
         Dim sLlamador As String = Programa.CreaLlamador()
         Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador, "/m")
-            Programa.Espera(Function() programa.EnVentana(Function() CType(programa.Campo("uxLabelFinalizado"), Label).Visible))
-            Assert.Equal("La actualización ha terminado.", programa.Texto("uxLabelFinalizado"))
+            Assert.Equal("La actualización ha terminado.", PruebaActualizacion.Termina(programa))
             Assert.Equal("3.0", PruebaActualizacion.Version(sLlamador & "/Modulos/Contabilidad.dll"))
         End Using
     End Sub
