@@ -354,11 +354,11 @@ Partial Public Class ActualizacionForm
                     If infoModulo.EsTipoListados Then
                         myRowModulo("VersionInstalada") = infoModulo.VersionPrincipalListados & "." & infoModulo.VersionSecundariaListados
 
-                        ' The minor part is compared only when the installed major is not lower. A
-                        ' lower major is always mandatory, whatever the minor.
+                        ' The minor part is compared only when the installed major is the same. A
+                        ' lower major is always mandatory, whatever the minor; a higher one needs nothing.
                         If infoModulo.VersionPrincipalListados < CInt(myRowModulo("VersionPrincipal")) Then
                             infoModulo.NecesitaActualizar = NecesitaActualizar.Obligatoria
-                        ElseIf infoModulo.VersionSecundariaListados < CInt(myRowModulo("VersionSecundaria")) Then
+                        ElseIf infoModulo.VersionPrincipalListados = CInt(myRowModulo("VersionPrincipal")) AndAlso infoModulo.VersionSecundariaListados < CInt(myRowModulo("VersionSecundaria")) Then
                             infoModulo.NecesitaActualizar = NecesitaActualizar.Opcional
                         End If
                         ' Módulo de tipo normal. Comprobamos las versiones con las de la dll.
@@ -367,7 +367,7 @@ Partial Public Class ActualizacionForm
 
                         If infoModulo.FileVersionInfo.FileMajorPart < CInt(myRowModulo("VersionPrincipal")) Then
                             infoModulo.NecesitaActualizar = NecesitaActualizar.Obligatoria
-                        ElseIf infoModulo.FileVersionInfo.FileMinorPart < CInt(myRowModulo("VersionSecundaria")) Then
+                        ElseIf infoModulo.FileVersionInfo.FileMajorPart = CInt(myRowModulo("VersionPrincipal")) AndAlso infoModulo.FileVersionInfo.FileMinorPart < CInt(myRowModulo("VersionSecundaria")) Then
                             infoModulo.NecesitaActualizar = NecesitaActualizar.Opcional
                         End If
 

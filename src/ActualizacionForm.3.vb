@@ -52,7 +52,7 @@ Partial Public Class ActualizacionForm
                         bPuedeCerrar = False
                     End If
                 Catch
-
+                    If Not myProceso.HasExited Then bPuedeCerrar = False
                 End Try
             End If
         Next
@@ -64,7 +64,7 @@ Partial Public Class ActualizacionForm
         Dim sRutaDescarga As String
         If CStr(myModulo.DataRow.Item("RutaInstalacion")).StartsWith("#") Then
             Dim sRutaCadena As String = sRutaProgramaLlamadorParametro
-            If Not sRutaCadena.StartsWith("\") Then
+            If Not sRutaCadena.EndsWith("\") Then
                 sRutaCadena += "\"
             End If
             sRutaDescarga = (CStr(myModulo.DataRow.Item("RutaInstalacion"))).Replace("#", sRutaCadena)
@@ -323,6 +323,8 @@ Partial Public Class ActualizacionForm
 
             Catch ex As Exception
                 Log(ex, Me)
+                bCancelado = True
+                ActualizacionSimplificadaTerminada()
             End Try
         End SyncLock
     End Sub
@@ -356,7 +358,7 @@ Partial Public Class ActualizacionForm
         Dim sRutaDescarga As String
         If CStr(myModulo.DataRow.Item("RutaInstalacion")).StartsWith("#") Then
             Dim sRutaCadena As String = sRutaProgramaLlamadorParametro
-            If Not sRutaCadena.StartsWith("\") Then
+            If Not sRutaCadena.EndsWith("\") Then
                 sRutaCadena += "\"
             End If
             sRutaDescarga = (CStr(myModulo.DataRow.Item("RutaInstalacion"))).Replace("#", sRutaCadena)

@@ -174,6 +174,11 @@ Partial Public Class ActualizacionForm
         End If
 
         If String.Equals(sServidorParametro, String.Empty) Then
+            If Not bServicioWebDisponible Then
+                If Not bOnix Then TerminaSplash()
+                MsgBox("No se ha podido conectar con el servicio de distribución, compruebe la conexión y vuelva a intentarlo.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Atención")
+                End
+            End If
             readerRutas = New IO.StringReader(sListaRutasDescarga)
             myDataSetRutasDescarga.ReadXml(readerRutas)
             myDataTableRutasDescarga = myDataSetRutasDescarga.Tables.Item("RutasDescargaPorIdAplicacion")
@@ -483,6 +488,7 @@ Partial Public Class ActualizacionForm
             If Not myDataTable.Columns.Contains("IdAplicacion") Then
                 myDataTable.Columns.Add("IdAplicacion", System.Type.GetType("System.Int32"))
                 myDataTable.Rows(0).Item("IdAplicacion") = iIdAplicacionParametro
+                iIdRutaPredeterminadaDescarga = CInt(myDataTable.Rows(0).Item("Valor"))
             Else
                 iIdRutaPredeterminadaDescarga = -1
                 Dim myDataRow As DataRow

@@ -13,6 +13,7 @@ Public Class AvisoForm
         ' Checked before decrementing, so the form closes on the 46th one-second tick, about 46
         ' seconds after loading.
         If iContador = 0 Then
+            myTimer.Enabled = False
             Me.Close()
         End If
         iContador = iContador - 1

@@ -56,6 +56,22 @@ Public Class PruebaActualizacion
     End Sub
 
     <Fact>
+    Public Sub LoInstaladoMasNuevoQueElServidorNoSeActualiza()
+        ' Informes 3.0 y Listados 2.0: versión principal mayor y secundaria menor que las del servidor (2.3 y 1.2).
+        Dim sLlamador As String = Programa.CreaLlamador()
+        Process.Start("python3", "-m zipfile -e " & Programa.sDatos & "/ftp/Contabilidad.zip " & sLlamador & "/Modulos").WaitForExit()
+        File.Copy(sLlamador & "/Modulos/Contabilidad.dll", sLlamador & "/Modulos/Informes.dll", True)
+        Directory.CreateDirectory(sLlamador & "/Listados")
+        File.WriteAllText(sLlamador & "/Listados/Listados.xml", "<Listados><Version><Principal>2</Principal><Secundaria>0</Secundaria></Version></Listados>")
+        Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador)
+            Assert.True(programa.Rejilla().All(Function(f) f.DefaultCellStyle.BackColor = Color.LightGreen))
+            programa.Pulsa("uxButtonActualizarAmbos")
+            Programa.Contesta("No hay actualizaciones obligatorias u opcionales.", "OK")
+            Assert.Equal("3.0", Version(sLlamador & "/Modulos/Informes.dll"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ActualizaSoloLaSeleccionEnSuOrden()
         Dim sLlamador As String = Programa.CreaLlamador()
         Using servicio As New Servicio(Servicio.sDireccion1), programa As Programa = Inicia(sLlamador)

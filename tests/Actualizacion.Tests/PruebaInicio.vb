@@ -64,6 +64,18 @@ Public Class PruebaInicio
     End Sub
 
     <Fact>
+    Public Sub SinRespuestaEnNingunaDireccionLoDiceYTermina()
+        Assert.Equal(0, Programa.EnOtroProceso("PruebaInicio.SinServicio", Programa.CreaLlamador()))
+    End Sub
+
+    ''' <summary>Escenario de otro proceso: vista simplificada sin servicio; acepta el aviso.</summary>
+    Public Shared Sub SinServicio(ByVal args As String())
+        Dim programa As New Programa("/p3", "/r" & args(0), "/ePrueba", "/d" & args(0) & "/descargas", "/o")
+        Programa.Contesta("No se ha podido conectar con el servicio de distribución", "OK")
+        Threading.Thread.Sleep(60000)
+    End Sub
+
+    <Fact>
     Public Sub LaLlamadaAsincronaAvisaConSuResultado()
         Using servicio As New Servicio(Servicio.sDireccion1)
             Dim proxy As New DistribucionSrv With {.Url = Servicio.sDireccion1 & "distribucionsrv.asmx"}
