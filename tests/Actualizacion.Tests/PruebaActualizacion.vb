@@ -46,7 +46,7 @@ Public Class PruebaActualizacion
 
             programa.Pulsa("uxButtonVolver")
             Programa.Espera(Function() programa.Rejilla().All(Function(f) f.DefaultCellStyle.BackColor = Color.LightGreen))
-            Assert.Equal("2.3", CStr(programa.Rejilla().First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = "Informes").Cells("uxColumnVersionInstalada").Value))
+            Assert.Equal("2.3", CStr(PruebaInicio.Fila(programa.Rejilla(), "Informes").Cells("uxColumnVersionInstalada").Value))
 
             ' Sin nada pendiente, lo dice y se queda en la lista.
             programa.Pulsa("uxButtonActualizarAmbos")

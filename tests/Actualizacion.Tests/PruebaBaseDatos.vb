@@ -36,14 +36,14 @@ Public Class PruebaBaseDatos
             Dim filas As List(Of DataGridViewRow) = programa.Rejilla()
             Dim esperado = {("Programa de prueba", "2.1", Color.LightGreen), ("Informes", "2.0", Color.Khaki), ("Contabilidad", "2.5", Color.LightCoral), ("Listados", "No instalado", Color.LightCoral)}
             For Each modulo In esperado
-                Dim fila As DataGridViewRow = filas.First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = modulo.Item1)
+                Dim fila As DataGridViewRow = PruebaInicio.Fila(filas, modulo.Item1)
                 Assert.Equal(modulo.Item2, CStr(fila.Cells("uxColumnVersionInstalada").Value))
                 Assert.Equal(modulo.Item3, fila.DefaultCellStyle.BackColor)
             Next
-            Dim informes As DataRow = CType(filas.First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = "Informes").DataBoundItem, DataRowView).Row
+            Dim informes As DataRow = CType(PruebaInicio.Fila(filas, "Informes").DataBoundItem, DataRowView).Row
             Assert.Equal("2.1: Informe de ventas por zona." & vbLf & "2.3: Exportación de informes a PDF.", CStr(informes("CambiosVersion")))
             ' Listados no tiene notas: el aviso muestra solo el tamaño.
-            Dim listados As DataGridViewRow = filas.First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = "Listados")
+            Dim listados As DataGridViewRow = PruebaInicio.Fila(filas, "Listados")
             Assert.True(IsDBNull(CType(listados.DataBoundItem, DataRowView).Row("CambiosVersion")), "notas")
             Dim aviso As ToolTip = programa.Campo("myToolTip")
             programa.EnVentana(Function()

@@ -6,7 +6,7 @@ Imports Actualizacion.com.zalmevia.tecnodistribucion
 ''' <summary>Arranque: la lista de módulos de la aplicación frente al servicio de distribución.</summary>
 Public Class PruebaInicio
 
-    Private Shared Function Fila(ByVal filas As List(Of DataGridViewRow), ByVal sNombre As String) As DataGridViewRow
+    Friend Shared Function Fila(ByVal filas As List(Of DataGridViewRow), ByVal sNombre As String) As DataGridViewRow
         Return filas.First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = sNombre)
     End Function
 

@@ -94,7 +94,7 @@ Public Class PruebaOpciones
                 Programa.Espera(Function() CStr(Configuracion("VerVersionesBeta").Rows(0)("Valor")) = "1")
             End Using
             Using programa As Programa = Inicia(sLlamador, False)
-                Dim informes As DataGridViewRow = programa.Rejilla().First(Function(f) CStr(f.Cells("uxColumnNombre").Value) = "Informes")
+                Dim informes As DataGridViewRow = PruebaInicio.Fila(programa.Rejilla(), "Informes")
                 Assert.Equal("2.4", CStr(informes.Cells("uxColumnVersionUltima").Value))
                 Assert.True(programa.EnVentana(Function() CType(programa.Campo("uxCheckBoxVerVersionesBeta"), CheckBox).Checked))
             End Using
