@@ -82,9 +82,9 @@ Partial Public Class ActualizacionForm
         Catch
         End Try
         If sCarpetaLocalPredeterminada = String.Empty Then
-            For Each DataRow As DataRow In myDataTableRutasDescarga.Rows
-                If CInt(DataRow.Item("Tipo")) = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion Then
-                    sCarpetaLocalPredeterminada = CStr(DataRow.Item("Carpeta"))
+            For Each myDataRow As DataRow In myDataTableRutasDescarga.Rows
+                If CInt(myDataRow.Item("Tipo")) = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion Then
+                    sCarpetaLocalPredeterminada = CStr(myDataRow.Item("Carpeta"))
                     iTipoDescarga = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion
                     Exit For
                 End If
@@ -136,9 +136,9 @@ Partial Public Class ActualizacionForm
         Select Case uxButtonCancelar.Text
             Case sCadenaSalir
                 Try
-                    Dim FInst As New Process
-                    FInst.StartInfo.FileName = sRutaProgramaLlamadorParametro & "\" & sProcesoLlamadorParametro & ".exe"
-                    FInst.Start()
+                    Dim myProcess As New Process
+                    myProcess.StartInfo.FileName = sRutaProgramaLlamadorParametro & "\" & sProcesoLlamadorParametro & ".exe"
+                    myProcess.Start()
                 Catch
                 End Try
                 End
@@ -276,15 +276,15 @@ Partial Public Class ActualizacionForm
             Try
 
                 bCancelado = False
-                Dim bHayActualizabes As Boolean
+                Dim bHayActualizables As Boolean
                 For Each myModulo As Modulo In myListModulos
                     If myModulo.ModuloInfo.NecesitaActualizar = Recursos.Comun.Actualizacion.NecesitaActualizar.Actualizable Or myModulo.ModuloInfo.NecesitaActualizar = Recursos.Comun.Actualizacion.NecesitaActualizar.Dudoso Or myModulo.ModuloInfo.EsPrincipal Then
-                        bHayActualizabes = True
+                        bHayActualizables = True
                         lTamañoDescargaTotal = lTamañoDescargaTotal + myModulo.ModuloInfo.TamañoDescarga
                         iActualizaciones += 1
                     End If
                 Next
-                If Not bHayActualizabes Then
+                If Not bHayActualizables Then
                     MsgBox("No hay actualizaciones obligatorias u opcionales.", MsgBoxStyle.Information, "Atención")
                     Exit Sub
                 End If
@@ -376,9 +376,9 @@ Partial Public Class ActualizacionForm
         Catch
         End Try
         If sCarpetaLocalPredeterminada = String.Empty Then
-            For Each DataRow As DataRow In myDataTableRutasDescarga.Rows
-                If CInt(DataRow.Item("Tipo")) = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion Then
-                    sCarpetaLocalPredeterminada = CStr(DataRow.Item("Carpeta"))
+            For Each myDataRow As DataRow In myDataTableRutasDescarga.Rows
+                If CInt(myDataRow.Item("Tipo")) = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion Then
+                    sCarpetaLocalPredeterminada = CStr(myDataRow.Item("Carpeta"))
                     iTipoDescarga = Recursos.Comun.Actualizacion.ActualizadorAsync.TipoDescarga.Actualizacion
                     Exit For
                 End If

@@ -129,9 +129,9 @@ Partial Public Class ActualizacionForm
         myActualizadorSimplificado.Usuario = sUsuarioActualizacion
         myActualizadorSimplificado.TamañoDescarga = myModuloActualizador.ModuloInfo.TamañoDescarga
 
-        Dim sCarpetaLocales(0) As String
-        sCarpetaLocales(0) = sCarpetaLocalPredeterminada
-        myActualizadorSimplificado.CarpetasLocales = sCarpetaLocales
+        Dim sCarpetasLocales(0) As String
+        sCarpetasLocales(0) = sCarpetaLocalPredeterminada
+        myActualizadorSimplificado.CarpetasLocales = sCarpetasLocales
         myActualizadorSimplificado.AbrirArchivoAlFinalizar = False
         GuardaConfigProgramaCargador()
 
@@ -275,15 +275,15 @@ Partial Public Class ActualizacionForm
                     iTipoDescarga = ActualizadorAsync.TipoDescarga.Principal
                     sCarpetaLocalPredeterminada = String.Empty
                     If CInt(myDataRow.Item("Principal")) = 1 Then
-                        iPosiblilidadDescarga = PosiblilidadDescarga.PrincipalPredeterminada
+                        iPosibilidadDescarga = PosibilidadDescarga.PrincipalPredeterminada
                     End If
                 Else
                     iTipoDescarga = ActualizadorAsync.TipoDescarga.CarpetaLocal
 
                     If CInt(myDataRow.Item("Disponible")) = 1 Then
-                        iPosiblilidadDescarga = PosiblilidadDescarga.CarpetaLocalPredeterminadaAcceso
+                        iPosibilidadDescarga = PosibilidadDescarga.CarpetaLocalPredeterminadaAcceso
                     Else
-                        iPosiblilidadDescarga = PosiblilidadDescarga.CarpetaLocalPredeterminadaNoAcceso
+                        iPosibilidadDescarga = PosibilidadDescarga.CarpetaLocalPredeterminadaNoAcceso
                     End If
                     sCarpetaLocalPredeterminada = myDataRow.Item("Carpeta")
                 End If
@@ -341,15 +341,15 @@ Partial Public Class ActualizacionForm
                         iTipoDescarga = ActualizadorAsync.TipoDescarga.Principal
                         sCarpetaLocalPredeterminada = String.Empty
                         If CInt(myDataRow.Item("Principal")) = 1 Then
-                            iPosiblilidadDescarga = PosiblilidadDescarga.PrincipalPredeterminada
+                            iPosibilidadDescarga = PosibilidadDescarga.PrincipalPredeterminada
                         End If
                     Else
                         iTipoDescarga = ActualizadorAsync.TipoDescarga.CarpetaLocal
 
                         If CInt(myDataRow.Item("Disponible")) = 1 Then
-                            iPosiblilidadDescarga = PosiblilidadDescarga.CarpetaLocalPredeterminadaAcceso
+                            iPosibilidadDescarga = PosibilidadDescarga.CarpetaLocalPredeterminadaAcceso
                         Else
-                            iPosiblilidadDescarga = PosiblilidadDescarga.CarpetaLocalPredeterminadaNoAcceso
+                            iPosibilidadDescarga = PosibilidadDescarga.CarpetaLocalPredeterminadaNoAcceso
                         End If
                         sCarpetaLocalPredeterminada = myDataRow.Item("Carpeta")
                     End If
@@ -409,7 +409,7 @@ Partial Public Class ActualizacionForm
 
     Private Sub CompruebaParametros()
         Dim sParam As String
-        Dim iLlevo As Integer = 2
+        Dim iLongitudModificador As Integer = 2
 
         '/p-> id de aplicación del producto del que se quiera actualizar
         '/s-> servidor de la base de datos
@@ -418,13 +418,13 @@ Partial Public Class ActualizacionForm
         '/d-> ruta del directorio que se quiera descargar
 
         For Each sParam In My.Application.CommandLineArgs
-            If sParam.StartsWith("/s") Then sServidorParametro = sParam.Remove(0, iLlevo).Trim
-            If sParam.StartsWith("/b") Then sBaseDatosParametro = sParam.Remove(0, iLlevo).Trim
-            If sParam.StartsWith("/p") Then iIdAplicacionParametro = CInt(sParam.Remove(0, iLlevo).Trim)
-            If sParam.StartsWith("/e") Then sProcesoLlamadorParametro = sParam.Remove(0, iLlevo).Trim
-            If sParam.StartsWith("/d") Then sRutaDescarga = sParam.Remove(0, iLlevo).Trim
-            If sParam.StartsWith("/r") Then sRutaProgramaLlamadorParametro = sParam.Remove(0, iLlevo).Trim
-            If sParam.StartsWith("/n") Then sNombreProgramaParametro = sParam.Remove(0, iLlevo).Trim
+            If sParam.StartsWith("/s") Then sServidorParametro = sParam.Remove(0, iLongitudModificador).Trim
+            If sParam.StartsWith("/b") Then sBaseDatosParametro = sParam.Remove(0, iLongitudModificador).Trim
+            If sParam.StartsWith("/p") Then iIdAplicacionParametro = CInt(sParam.Remove(0, iLongitudModificador).Trim)
+            If sParam.StartsWith("/e") Then sProcesoLlamadorParametro = sParam.Remove(0, iLongitudModificador).Trim
+            If sParam.StartsWith("/d") Then sRutaDescarga = sParam.Remove(0, iLongitudModificador).Trim
+            If sParam.StartsWith("/r") Then sRutaProgramaLlamadorParametro = sParam.Remove(0, iLongitudModificador).Trim
+            If sParam.StartsWith("/n") Then sNombreProgramaParametro = sParam.Remove(0, iLongitudModificador).Trim
             If sParam.StartsWith("/m") Then bForzadoObligatorio = True
             If sParam.StartsWith("/c") Then bCerrarProcesos = True
             If sParam.StartsWith("/o") Then bOnix = True

@@ -28,7 +28,7 @@ Partial Public Class ActualizacionForm
         ActualizacionSencilla
     End Enum
 
-    Private Enum PosiblilidadDescarga
+    Private Enum PosibilidadDescarga
         PrincipalPredeterminada
         CarpetaLocalPredeterminadaNoAcceso
         CarpetaLocalPredeterminadaAcceso
@@ -43,7 +43,7 @@ Partial Public Class ActualizacionForm
         Dim sRutaDestino As String
         Dim oModuloInfo As ModuloInfo
         Dim sRutaDestinoAux As String
-        Dim sReposiorioAux As String
+        Dim sRepositorioAux As String
         If bServicioWebDisponible Then
             'Cogemos los datos de los módulos
             myServicio.Proxy = Nothing
@@ -74,11 +74,11 @@ Partial Public Class ActualizacionForm
                     'Tenemos una actualización, hay que descargar el ejecutable de la
                     'Actualización y comprobar su versión
                     If CStr(oDataRow("RutaInstalacion")).StartsWith("#") Then
-                        sReposiorioAux = sRutaProgramaLlamadorParametro
-                        If Not sReposiorioAux.EndsWith("\") Then
-                            sReposiorioAux = sReposiorioAux & "\"
+                        sRepositorioAux = sRutaProgramaLlamadorParametro
+                        If Not sRepositorioAux.EndsWith("\") Then
+                            sRepositorioAux = sRepositorioAux & "\"
                         End If
-                        sRutaDestinoAux = CStr(oDataRow("RutaInstalacion")).Replace("#", sReposiorioAux)
+                        sRutaDestinoAux = CStr(oDataRow("RutaInstalacion")).Replace("#", sRepositorioAux)
                     Else
                         sRutaDestinoAux = CStr(oDataRow("RutaInstalacion"))
                     End If
@@ -250,14 +250,12 @@ Partial Public Class ActualizacionForm
     Private Sub CompruebaProcesoRemoto()
         Try
             If bRemoto Then
-                Dim procs() As Process
-                Dim pr1 As Process
-                Dim nombres As String
+                Dim procesos() As Process
+                Dim proceso As Process
 
-                procs = Process.GetProcesses(Environment.MachineName)
-                For Each pr1 In procs
-                    nombres = pr1.ProcessName
-                    If String.Equals(nombres, sProcesoLlamadorParametro) Then
+                procesos = Process.GetProcesses(Environment.MachineName)
+                For Each proceso In procesos
+                    If String.Equals(proceso.ProcessName, sProcesoLlamadorParametro) Then
                         Try
                             Dim fs As FileStream
 
@@ -288,17 +286,17 @@ Partial Public Class ActualizacionForm
     Private Sub CompruebaModoApertura()
 
         Dim sRutaProgramaCargador As String
-        Dim sParametrosProgramaCargdor As String
+        Dim sParametrosProgramaCargador As String
         Try
             'Comprobamos si la aplicacion se ha abierto desde el Programa Cargador
             sRutaProgramaCargador = CogeRutaProgramaCargador()
-            sParametrosProgramaCargdor = CogeParametrosProgramaCargador()
+            sParametrosProgramaCargador = CogeParametrosProgramaCargador()
             BorraConfigProgramaCargador()
-            If sRutaProgramaCargador = String.Empty Or sParametrosProgramaCargdor.Length <= 6 Then
+            If sRutaProgramaCargador = String.Empty Or sParametrosProgramaCargador.Length <= 6 Then
                 Exit Sub
             End If
             If Not String.Equals(sRutaProgramaCargador, sCadenaNulo) Then
-                Shell(sRutaProgramaCargador & "/LoaderActualizacion.exe  /n" & sParametrosProgramaCargdor, AppWinStyle.NormalFocus)
+                Shell(sRutaProgramaCargador & "/LoaderActualizacion.exe  /n" & sParametrosProgramaCargador, AppWinStyle.NormalFocus)
                 End
             End If
         Catch
@@ -635,9 +633,9 @@ Partial Public Class ActualizacionForm
     Private Sub uxbtnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uxbtnSalir.Click
         If bEjecutarAlSalir Then
             'Llamar al ejecutable pasado por parámetros
-            Dim p As New Process
-            p.StartInfo.FileName = sRutaProgramaLlamadorParametro & "\" & sProcesoLlamadorParametro & ".exe"
-            p.Start()
+            Dim myProcess As New Process
+            myProcess.StartInfo.FileName = sRutaProgramaLlamadorParametro & "\" & sProcesoLlamadorParametro & ".exe"
+            myProcess.Start()
         End If
         End
     End Sub

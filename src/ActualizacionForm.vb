@@ -116,7 +116,7 @@ Partial Public Class ActualizacionForm
     Private bMostrarMensajeReinicio As Boolean
     Private bCancelado As Boolean
     Private iTipoDescarga As ActualizadorAsync.TipoDescarga
-    Private iPosiblilidadDescarga As PosiblilidadDescarga
+    Private iPosibilidadDescarga As PosibilidadDescarga
     Private sServidorPrincipal As String
     Private sUsuarioPrincipal As String
     Private sContrasenaPrincipal As String

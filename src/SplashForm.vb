@@ -2,7 +2,7 @@ Public Class SplashForm
 
     Dim iContador As Integer
 
-    Private Sub PlantillaModiForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplashForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             uxTimer.Start()
         Catch
