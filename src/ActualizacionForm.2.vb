@@ -474,8 +474,7 @@ Partial Public Class ActualizacionForm
         ' Propósito : Coge el color y pinta el grid view a partir de las filas con los datos.
         '----------------------------------------------------------------------------------------
         Private Sub PintarDataGridView()
-            For Each fila As DataGridViewRow In uxDataGridView.Rows
-                Dim filaGrid As DataGridViewRow = uxDataGridView.Rows(fila.Index)
+            For Each filaGrid As DataGridViewRow In uxDataGridView.Rows
                 If CStr(filaGrid.Cells("uxColumnVersionInstalada").Value) = sNoInstalado Then
                     ' Color de no instalado
                     filaGrid.DefaultCellStyle.BackColor = Color.LightCoral
@@ -501,7 +500,6 @@ Partial Public Class ActualizacionForm
                         filaGrid.DefaultCellStyle.BackColor = Color.LightGreen
                     End If
                 End If
-                filaGrid = Nothing
             Next
 
         End Sub

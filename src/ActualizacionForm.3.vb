@@ -177,11 +177,11 @@ Partial Public Class ActualizacionForm
 
     Private Sub myActualizador_ProgresoRealizado(ByVal sender As Object, ByVal e As System.EventArgs) Handles myActualizador.ProgresoRealizado
         Try
-            uxLabelBytes.Text = "Completados " & Format(myActualizador.BytesRecibidos / 1024 ^ 2, "N2") & " de " & Format(myModuloActual.ModuloInfo.TamañoDescarga / 1024 ^ 2, "N2") & " MB"
+            uxLabelBytes.Text = "Completados " & Format(myActualizador.BytesRecibidos / iConvByteMega, "N2") & " de " & Format(myModuloActual.ModuloInfo.TamañoDescarga / iConvByteMega, "N2") & " MB"
             uxProgressBar.Value = CInt((myActualizador.BytesRecibidos / myModuloActual.ModuloInfo.TamañoDescarga * 100))
             uxLabelPorcentaje.Text = uxProgressBar.Value & " %"
         Catch
-            uxLabelBytes.Text = "Completados " & Format(myActualizador.BytesRecibidos / 1024 ^ 2, "N2") & " de (desconocido)"
+            uxLabelBytes.Text = "Completados " & Format(myActualizador.BytesRecibidos / iConvByteMega, "N2") & " de (desconocido)"
             uxProgressBar.Value = 0
             uxLabelPorcentaje.Text = "0 %"
         End Try

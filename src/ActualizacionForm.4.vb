@@ -16,7 +16,7 @@ Partial Public Class ActualizacionForm
 
     Private Sub myActualizadorSimplificado_ProgresoRealizado(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles myActualizadorSimplificado.ProgresoRealizado
         Try
-            uxLabelBytesSimplificado.Text = "Completados " & Format(myActualizadorSimplificado.BytesRecibidos / 1024 / 1024, "N2") & " MB de " & Format(CDbl(Datos.IsNullOrNothing(myModuloActual.ModuloInfo.TamañoDescarga, myActualizadorSimplificado.TamañoDescarga)) / 1024 / 1024, "N2") & " MB"
+            uxLabelBytesSimplificado.Text = "Completados " & Format(myActualizadorSimplificado.BytesRecibidos / iConvByteMega, "N2") & " MB de " & Format(CDbl(Datos.IsNullOrNothing(myModuloActual.ModuloInfo.TamañoDescarga, myActualizadorSimplificado.TamañoDescarga)) / iConvByteMega, "N2") & " MB"
 
             If CInt((myActualizadorSimplificado.BytesRecibidos + lBytesDescargados) / lTamañoDescargaTotal * 100) = 100 Then
                 uxProgressBarSimplificado.Value = 99
@@ -29,7 +29,7 @@ Partial Public Class ActualizacionForm
                 uxlblEstadoSimplificado.Text = " Instalando actualización" & sNumeroActualizacion
             End If
         Catch
-            uxLabelBytesSimplificado.Text = "Completados " & Format(myActualizadorSimplificado.BytesRecibidos / 1024 / 1024, "N2") & " MB de (desconocido)"
+            uxLabelBytesSimplificado.Text = "Completados " & Format(myActualizadorSimplificado.BytesRecibidos / iConvByteMega, "N2") & " MB de (desconocido)"
             uxProgressBarSimplificado.Value = 0
             uxLabelPorcentajeSimplificado.Text = "0 %"
         End Try
@@ -264,7 +264,7 @@ Partial Public Class ActualizacionForm
                                 Exit For
                             End If
                         Next
-                        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+                        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
                     End If
             End Select
 
@@ -331,7 +331,7 @@ Partial Public Class ActualizacionForm
                     Exit For
                 End If
             Next
-            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
 
             iIdRutaPredeterminadaDescarga = CInt(.Item("IdRutaDescarga"))
 
@@ -370,7 +370,7 @@ Partial Public Class ActualizacionForm
             myDataSetConfigActualizacion.Tables.Item("ServidorAccesoRemoto").Rows.Item(0).Item("Valor") = 0
         End If
 
-        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
     End Sub
 
     Private Sub uxCheckBoxVerVersionesBeta_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uxCheckBoxVerVersionesBeta.CheckedChanged
@@ -388,7 +388,7 @@ Partial Public Class ActualizacionForm
             MsgBox("Reinicie el actualizador para que los cambios surtan efecto.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Atención")
         End If
 
-        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
     End Sub
 
     Private Sub CompruebaTablaVerVersionesBeta()
@@ -399,7 +399,7 @@ Partial Public Class ActualizacionForm
             myDataSetConfigActualizacion.Tables.Item("VerVersionesBeta").Rows.Add()
             myDataSetConfigActualizacion.Tables.Item("VerVersionesBeta").Rows(0).Item("Valor") = 0
 
-            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
         End If
     End Sub
 
@@ -481,7 +481,7 @@ Partial Public Class ActualizacionForm
     Private Sub InicializaVariablesActualizacion()
         Try
             'Ojo con la excepción
-            myDataSetConfigActualizacion.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+            myDataSetConfigActualizacion.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
 
             Dim myDataTable As DataTable, myDataRowRutaPredeterminada As DataRow
             myDataTable = myDataSetConfigActualizacion.Tables.Item("RutaPredeterminadaDescarga")
@@ -520,7 +520,7 @@ Partial Public Class ActualizacionForm
             End If
             bMostrarMensajeReinicio = True
 
-            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+            myDataSetConfigActualizacion.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
         Catch
         End Try
     End Sub

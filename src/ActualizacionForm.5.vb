@@ -47,11 +47,11 @@ Partial Public Class ActualizacionForm
         If bServicioWebDisponible Then
             'Cogemos los datos de los módulos
             myServicio.Proxy = Nothing
-            sDatosXML = myServicio.CogeModulosPorIdAplicacion(1)
+            sDatosXML = myServicio.CogeModulosPorIdAplicacion(iIdAplicacionActualizador)
             Dim sr As New StringReader(sDatosXML)
             oDataSetModulos.ReadXml(sr)
             'Cogemos las rutas
-            sDatosXML = myServicio.CogeRutasDescargaPorIdAplicacion(1)
+            sDatosXML = myServicio.CogeRutasDescargaPorIdAplicacion(iIdAplicacionActualizador)
             Dim sr1 As New StringReader(sDatosXML)
             oDataSetDescarga.ReadXml(sr1)
             'Cargamos los datos del servidor
@@ -199,7 +199,7 @@ Partial Public Class ActualizacionForm
             If CInt(oDataRow("TamanoDescarga")) = -1 Then
                 sTexto = "Tamaño de descarga: (no disponible)"
             Else
-                sTexto = "Tamaño de descarga: " & Format(CInt(oDataRow("TamanoDescarga")) / 1048576, "N2") & " MB"
+                sTexto = "Tamaño de descarga: " & Format(CInt(oDataRow("TamanoDescarga")) / iConvByteMega, "N2") & " MB"
             End If
             If Not oDataRow.IsNull("CambiosVersion") Then
                 sCambios = CStr(oDataRow("CambiosVersion"))
@@ -262,7 +262,6 @@ Partial Public Class ActualizacionForm
                             fs = File.Create(sRutaDescarga & "\" & "temporal.temp")
                             fs.SetLength(128)
                             fs.Close()
-                            fs = Nothing
                         Catch ex As Exception
 
                         End Try
@@ -296,7 +295,7 @@ Partial Public Class ActualizacionForm
                 Exit Sub
             End If
             If Not String.Equals(sRutaProgramaCargador, sCadenaNulo) Then
-                Shell(sRutaProgramaCargador & "/LoaderActualizacion.exe  /n" & sParametrosProgramaCargador, AppWinStyle.NormalFocus)
+                Shell(sRutaProgramaCargador & "/LoaderActualizacion.exe " & sCadenaParametroLoader & sParametrosProgramaCargador, AppWinStyle.NormalFocus)
                 End
             End If
         Catch
@@ -306,8 +305,8 @@ Partial Public Class ActualizacionForm
     Private Sub GuardaConfigProgramaCargador()
         Dim odataSet As New DataSet
         Dim sb As New StringBuilder
-        If File.Exists(GLOBAL_Ruta & "\ConfigActualizacion.xml") Then
-            odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        If File.Exists(GLOBAL_Ruta & "\" & sXMLConfiguracion) Then
+            odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
         Else
             odataSet = New DataSet
         End If
@@ -425,13 +424,13 @@ Partial Public Class ActualizacionForm
                 .Rows(0).Item("Valor") = IIf(bOnix, 1, 0)
             End With
         End With
-        odataSet.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        odataSet.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
     End Sub
 
     Private Function CogeRutaProgramaCargador() As String
         Dim odataSet As New DataSet
 
-        odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
         If odataSet.Tables.Contains("RutaProgramaCargador") AndAlso _
             odataSet.Tables("RutaProgramaCargador").Rows.Count <> 0 Then
             Return CStr(odataSet.Tables("RutaProgramaCargador").Rows(0).Item("Valor"))
@@ -445,7 +444,7 @@ Partial Public Class ActualizacionForm
         Dim sParametros As String = String.Empty
         Dim sTmp As String
 
-        odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
         sParametros = sParametros & " /m " & "1" & " "
         If odataSet.Tables.Contains("ParametroIdAplicacion") AndAlso _
             odataSet.Tables("ParametroIdAplicacion").Rows.Count <> 0 Then
@@ -470,8 +469,8 @@ Partial Public Class ActualizacionForm
         Dim odataSet As New DataSet
         Dim sParametros As String = String.Empty
 
-        If File.Exists(GLOBAL_Ruta & "\ConfigActualizacion.xml") Then
-            odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        If File.Exists(GLOBAL_Ruta & "\" & sXMLConfiguracion) Then
+            odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
             If odataSet.Tables.Contains("ParametroIdAplicacion") AndAlso _
                 odataSet.Tables("ParametroIdAplicacion").Rows.Count <> 0 Then
                 iIdAplicacionParametro = CInt(odataSet.Tables("ParametroIdAplicacion").Rows(0).Item("Valor"))
@@ -523,8 +522,8 @@ Partial Public Class ActualizacionForm
 
         Dim odataSet As New DataSet
 
-        If File.Exists(GLOBAL_Ruta & "\ConfigActualizacion.xml") Then
-            odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        If File.Exists(GLOBAL_Ruta & "\" & sXMLConfiguracion) Then
+            odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
 
             If odataSet.Tables.Contains("RutaProgramaCargador") AndAlso _
              odataSet.Tables("RutaProgramaCargador").Rows.Count <> 0 Then
@@ -579,15 +578,15 @@ Partial Public Class ActualizacionForm
         Else
             odataSet = New DataSet
         End If
-        odataSet.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        odataSet.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
     End Sub
 
     Private Sub BorraConfigPrograma()
 
         Dim odataSet As New DataSet
 
-        If File.Exists(GLOBAL_Ruta & "\ConfigActualizacion.xml") Then
-            odataSet.ReadXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        If File.Exists(GLOBAL_Ruta & "\" & sXMLConfiguracion) Then
+            odataSet.ReadXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
             If odataSet.Tables.Contains("RutaProgramaCargador") Then
                 odataSet.Tables.Remove(odataSet.Tables("RutaProgramaCargador"))
             End If
@@ -626,7 +625,7 @@ Partial Public Class ActualizacionForm
         Else
             odataSet = New DataSet
         End If
-        odataSet.WriteXml(GLOBAL_Ruta & "\ConfigActualizacion.xml")
+        odataSet.WriteXml(GLOBAL_Ruta & "\" & sXMLConfiguracion)
     End Sub
 
     'Es el evento click del boton de salir para controlar si se llama a la ejecucion de otro programa
